@@ -7,7 +7,7 @@ Partial Public Class frmPrincipal
 
 #Region " Inicio "
 
-    Private Sub HandleHomeClick(sender As Object, e As EventArgs)
+    Private Sub HandleHomeClick(sender As Object, e As EventArgs) Handles bt_salirbusqueda.Click, bt_cancelar.Click
 
         PantallaInicial()
 
@@ -138,27 +138,27 @@ Partial Public Class frmPrincipal
             txt_descuento.Text = IIf(IsDBNull(txt_descuento.Text) = True, "0.00", txt_descuento.Text)
             txt_observaciones.Text = IIf(IsDBNull(txt_observaciones.Text) = True, cadenavacia, txt_observaciones.Text)
 
-            Where += """" & DoblarComillas(txt_nombre.Text) & ""","
-            Where += """" & DoblarComillas(txt_apellidos.Text) & ""","
-            Where += """" & DoblarComillas(txt_cif.Text) & ""","
-            Where += """" & DoblarComillas(txt_direccion.Text) & ""","
-            Where += """" & DoblarComillas(txt_numero.Text) & ""","
-            Where += """" & DoblarComillas(txt_piso.Text) & ""","
-            Where += """" & DoblarComillas(txt_puerta.Text) & ""","
-            Where += """" & DoblarComillas(txt_poblacion.Text) & ""","
-            Where += """" & DoblarComillas(txt_cp.Text) & ""","
-            Where += """" & DoblarComillas(txt_telefono.Text) & ""","
-            Where += """" & DoblarComillas(txt_movil.Text) & ""","
-            Where += """" & DoblarComillas(txt_mail.Text) & ""","
-            Where += """" & DoblarComillas(txt_provincia.Text) & ""","
-            Where += """" & DoblarComillas(txt_descuento.Text) & ""","
-            Where += """" & DoblarComillas(txt_observaciones.Text) & """"
+            Where += "nombre=""" & DoblarComillas(txt_nombre.Text) & ""","
+            Where += "apellidos=""" & DoblarComillas(txt_apellidos.Text) & ""","
+            Where += "cif=""" & DoblarComillas(txt_cif.Text) & ""","
+            Where += "direccion=""" & DoblarComillas(txt_direccion.Text) & ""","
+            Where += "numero=""" & DoblarComillas(txt_numero.Text) & ""","
+            Where += "piso=""" & DoblarComillas(txt_piso.Text) & ""","
+            Where += "puerta=""" & DoblarComillas(txt_puerta.Text) & ""","
+            Where += "poblacion=""" & DoblarComillas(txt_poblacion.Text) & ""","
+            Where += "cp=""" & DoblarComillas(txt_cp.Text) & ""","
+            Where += "telefono=""" & DoblarComillas(txt_telefono.Text) & ""","
+            Where += "movil=""" & DoblarComillas(txt_movil.Text) & ""","
+            Where += "mail=""" & DoblarComillas(txt_mail.Text) & ""","
+            Where += "provincia=""" & DoblarComillas(txt_provincia.Text) & ""","
+            Where += "descuento=""" & DoblarComillas(txt_descuento.Text) & ""","
+            Where += "observaciones=""" & DoblarComillas(txt_observaciones.Text) & """"
 
             ' Only the row whose Codigo equals the code shown on the card is updated.
             Utilidades.Update_BD_Local(Tabla_Clientes, Where, "", False, "Codigo=" & CodigoNumerico & "", False, "", "", "", -1)
 
-            ' After an edit the Tag takes CodigoClienteActual, not the code read from the label.
-            lblCod.Tag = CodigoClienteActual
+            ' After an edit the Tag takes idClienteActual, not the code read from the label.
+            lblCod.Tag = idClienteActual
 
             '-- Comprobar si viene de la ventana de pedidos telefónicos
             If bPedTelefonico Or bPedTelefonicoModificacion Then OnFormClosingSave(bt_salir, Nothing)

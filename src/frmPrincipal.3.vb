@@ -34,7 +34,7 @@ Partial Public Class frmPrincipal
 
     Public Sub cargarGridtodosClientes()
         Dim sql As String = ResourceKeyLookup.GetString(7812)
-        Dim dt As DataTable = conexi.ConsultaBD_DataTable(sql)
+        Dim dt As DataTable = conexionNet.ConsultaBD_DataTable(sql)
 
         grid_Clientes.DataSource = dt
 
@@ -125,7 +125,7 @@ Partial Public Class frmPrincipal
     Private Sub CheckLicenseOnLoad(sender As Object, e As EventArgs) Handles Me.Shown
 
         If IsLicenseValid() = False Then
-            Dim f As New Avisos.frmModCaducado(cn, color_fondo, cd, _resizer, idiomaTrad)
+            Dim f As New Avisos.frmModCaducado(conexionBD, color_fondo, cd, _resizer, sIdioma)
             Dim fDia As DialogResult = f.ShowDialog
             frmPrincipal.m_frmInstance = Nothing
             Me.Close()
@@ -153,7 +153,7 @@ Partial Public Class frmPrincipal
         Return fechaCorrecta
     End Function
 
-    Private Sub OnKeyboardButtonClick(sender As Object, e As EventArgs) Handles bt_8.Click, Button24.Click, bt_9.Click, Button25.Click, bt_6.Click, Button26.Click, bt_5.Click, Button27.Click, bt_4.Click, Button28.Click, bt_1.Click, bt_2.Click, bt_3.Click, bt_7.Click, Button32.Click, bt_0.Click, Button33.Click, bt_ce.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click
+    Private Sub OnKeyboardButtonClick(sender As Object, e As EventArgs) Handles Digit8Button.Click, Button24.Click, Digit9Button.Click, Button25.Click, Digit6Button.Click, Button26.Click, Digit5Button.Click, Button27.Click, Digit4Button.Click, Button28.Click, Digit1Button.Click, Digit2Button.Click, Digit3Button.Click, Digit7Button.Click, Button32.Click, Digit0Button.Click, Button33.Click, ClearEntryButton.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click
         EscribirTeclado(sender)
     End Sub
 
@@ -203,14 +203,14 @@ Partial Public Class frmPrincipal
     Private Sub OnTextBoxEnter(sender As Object, e As EventArgs) Handles txt_cif1.GotFocus, txt_movil1.GotFocus, txt_telefono1.GotFocus, txt_mail1.GotFocus, txt_provincia1.GotFocus, txt_apellidos1.GotFocus, txt_nombre1.GotFocus, txt_poblacion1.GotFocus, txt_cif.GotFocus, txt_movil.GotFocus, txt_telefono.GotFocus, txt_mail.GotFocus, txt_descuento.GotFocus, txt_provincia.GotFocus, txt_puerta.GotFocus, txt_numero.GotFocus, txt_piso.GotFocus, txt_observaciones.GotFocus, txt_direccion.GotFocus, txt_apellidos.GotFocus, txt_nombre.GotFocus, txt_poblacion.GotFocus, txt_cp.GotFocus
         ' Remembers the box so the on-screen keyboard knows where to write.
         txt_activa = sender
-        CallByName(sender, ResourceKeyLookup.GetString(8015), CallType.Let, ColorearNet.ObtenerColor_Foco)
+        CallByName(sender, ResourceKeyLookup.GetString(8015), CallType.Let, colorear.ObtenerColor_Foco)
         CallByName(sender, ResourceKeyLookup.GetString(8034), CallType.Method)
     End Sub
 
     Private Sub OnTextBoxLeave(sender As Object, e As EventArgs) Handles txt_cif1.LostFocus, txt_movil1.LostFocus, txt_telefono1.LostFocus, txt_mail1.LostFocus, txt_provincia1.LostFocus, txt_apellidos1.LostFocus, txt_nombre1.LostFocus, txt_poblacion1.LostFocus, txt_cif.LostFocus, txt_movil.LostFocus, txt_telefono.LostFocus, txt_mail.LostFocus, txt_descuento.LostFocus, txt_provincia.LostFocus, txt_puerta.LostFocus, txt_numero.LostFocus, txt_piso.LostFocus, txt_observaciones.LostFocus, txt_direccion.LostFocus, txt_apellidos.LostFocus, txt_nombre.LostFocus, txt_poblacion.LostFocus, txt_cp.LostFocus
         ' txt_activa is deliberately left set here. Pressing a keyboard button takes the focus
         ' away from the box, and the key must still reach it.
-        CallByName(sender, ResourceKeyLookup.GetString(8015), CallType.Let, ColorearNet.ObtenercolorTextBox)
+        CallByName(sender, ResourceKeyLookup.GetString(8015), CallType.Let, colorear.ObtenercolorTextBox)
     End Sub
 
     ''' <summary>
@@ -237,7 +237,7 @@ Partial Public Class frmPrincipal
     Public Sub lanzarPrincipal()
         obtenerconstantes()
 
-        Dim c = ColorearNet
+        Dim c = colorear
         c.ColorearFormulario(Me)
 
         Dim r = _resizer
@@ -249,24 +249,24 @@ Partial Public Class frmPrincipal
 
         ApplyTranslation()
 
-        color_texto = ColorearNet.Obtenercolorletra
-        color_padre = ColorearNet.ObtenercolorHijo
-        color_resalto = ColorearNet.ObtenerColor_Resalto
-        color_boton = ColorearNet.ObtenercolorFondoBoton
-        color_marcoboton = ColorearNet.ObtenerColor_MarcoBoton
-        color_hijo = ColorearNet.ObtenercolorHijo
-        color_letra = ColorearNet.Obtenercolorletra
-        color_cajatexto = ColorearNet.ObtenercolorTextBox
-        color_foco = ColorearNet.ObtenerColor_Foco
-        color_barra = ColorearNet.ObtenerColor_Barras
+        color_texto = colorear.Obtenercolorletra
+        color_padre = colorear.ObtenercolorHijo
+        color_resalto = colorear.ObtenerColor_Resalto
+        color_boton = colorear.ObtenercolorFondoBoton
+        color_marcoboton = colorear.ObtenerColor_MarcoBoton
+        color_hijo = colorear.ObtenercolorHijo
+        color_letra = colorear.Obtenercolorletra
+        color_cajatexto = colorear.ObtenercolorTextBox
+        color_foco = colorear.ObtenerColor_Foco
+        color_barra = colorear.ObtenerColor_Barras
     End Sub
 
     Private Sub ApplyTranslation()
-        ' Translation is skipped for the default language. It also uses cn, so the connection must
+        ' Translation is skipped for the default language. It also uses conexionBD, so the connection must
         ' be set by then.
-        If idiomaTrad <> ResourceKeyLookup.GetString(8053) Then
+        If sIdioma <> ResourceKeyLookup.GetString(8053) Then
             traductor = New IdiomasNet
-            traductor.TraducirFormulario(cn, Me)
+            traductor.TraducirFormulario(conexionBD, Me)
         End If
 
     End Sub
@@ -296,11 +296,11 @@ Partial Public Class frmPrincipal
                 If nArchivo.Length > 0 Then
                     Dim microsoftydir = ResourceKeyLookup.GetString(8074)
                     Dim archivo = microsoftydir & nArchivo
-                    cn = New OleDbConnection(archivo)
+                    conexionBD = New OleDbConnection(archivo)
 
 
                     Try
-                        cn.Open()
+                        conexionBD.Open()
                     Catch ex As Exception
                     End Try
 
@@ -316,9 +316,9 @@ Partial Public Class frmPrincipal
         Dim nombreBD As String = ""
         ' The name is the file name up to the first separator. For connection strings containing
         ' either key, the database name is used instead. The result is always upper case.
-        nombreBD = Split(System.IO.Path.GetFileName(cn.DataSource), ResourceKeyLookup.GetString(7806))(0)
-        If LCase(cn.ConnectionString).Contains(ResourceKeyLookup.GetString(8484)) Or LCase(cn.ConnectionString).Contains(ResourceKeyLookup.GetString(8493)) Then
-            nombreBD = cn.Database
+        nombreBD = Split(System.IO.Path.GetFileName(conexionBD.DataSource), ResourceKeyLookup.GetString(7806))(0)
+        If LCase(conexionBD.ConnectionString).Contains(ResourceKeyLookup.GetString(8484)) Or LCase(conexionBD.ConnectionString).Contains(ResourceKeyLookup.GetString(8493)) Then
+            nombreBD = conexionBD.Database
         End If
 
         Return UCase(nombreBD)

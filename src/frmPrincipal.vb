@@ -16,8 +16,24 @@ Partial Public Class frmPrincipal
     Dim datobusqueda As Integer
     Dim bcll As Boolean
     Dim frmInstancia As Form
+    Dim conexionBD As OleDb.OleDbConnection
+    Dim conexionNet As ConexionNet
+    Dim utilidades As Utilidades1Net
+    Dim colorear As ColorearNet
+    Dim licencia As New ClsUtilidadesNet
+    Dim traductor As IdiomasNet
+    Dim cb As OleDb.OleDbConnection
+    Dim txt_activa As TextBox
+    Shared m_frmInstance As frmPrincipal
+    Dim sDisco, sProc, sIdioma, rutaCompleta, nombreBD As String
+    Dim idClienteActual As Integer
+    Dim FuncionActual, cadenavacia, Tabla_Clientes, msgan1, msgan2 As String
+    Dim _nombrePrograma, _versionPrograma, _rutaDatos, cd As String
+    Dim _iconoPrograma As Icon
+    Dim color_fondo, color_texto, color_padre, color_resalto, color_boton, color_marcoboton, color_hijo, color_letra, color_cajatexto, color_foco, color_barra As Color
 
     Public Sub New(ByVal conexion As OleDb.OleDbConnection, ByVal disco As String, ByVal proc As String, ByVal idiomaTrad As String)
+        InitializeComponent()
         conexionBD = conexion
         conexionNet = New ConexionNet(conexionBD)
         sDisco = disco
@@ -32,6 +48,7 @@ Partial Public Class frmPrincipal
     End Sub
 
     Public Sub New()
+        InitializeComponent()
         ObtenerDisco_Procesador(sDisco, sProc)
         conexionNet = ConexionNet.AbrirConexion()
         conexionBD = conexionNet._conexion
@@ -189,27 +206,39 @@ Partial Public Class frmPrincipal
     Private Sub OnNewClientClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdnuevo.Click
         If utilidades.ComprobarLimiteItems("Clientes") = False Then
             limpiarcajas()
-            bt_aceptar.Visible = True
-            bt_cancelar.Visible = True
-            cmdnuevo.Visible = False
-            cmdeliminar.Visible = False
-            cmdmodificar.Visible = False
-            bt_buscar.Visible = False
-            bt_aceptar.Top = bt_salir.Top
-            bt_cancelar.Top = bt_buscar.Top
-            bt_cancelar.Left = bt_buscar.Left
-            bt_aceptar.Left = bt_salir.Left
-            txt_cif.Select(txt_cif.Text.Length, 0)
-            accion = "Añadir"
-            panel_historico.Visible = False
-            habilitardatos()
-            colorescajatexto()
-            txt_telefono.BackColor = color_foco
-            txt_telefono.Focus()
+            modoedicion()
+            FuncionActual = "Nuevo"
         Else
             Dim fal As New Avisos.frmAvisoLimite(conexionBD, sDisco, sProc, _resizer, sIdioma, "Clientes")
             Dim dr As DialogResult = fal.ShowDialog
         End If
+    End Sub
+
+    Private Sub cmdmodificar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdmodificar.Click
+        modoedicion()
+        FuncionActual = "Modificar"
+    End Sub
+
+    ''' <summary>
+    ''' The card's boxes become editable and accept and cancel take the place of the other buttons.
+    ''' </summary>
+    Private Sub modoedicion()
+        bt_aceptar.Visible = True
+        bt_cancelar.Visible = True
+        cmdnuevo.Visible = False
+        cmdeliminar.Visible = False
+        cmdmodificar.Visible = False
+        bt_buscar.Visible = False
+        bt_aceptar.Top = bt_salir.Top
+        bt_cancelar.Top = bt_buscar.Top
+        bt_cancelar.Left = bt_buscar.Left
+        bt_aceptar.Left = bt_salir.Left
+        txt_cif.Select(txt_cif.Text.Length, 0)
+        panel_historico.Visible = False
+        habilitardatos()
+        colorescajatexto()
+        txt_telefono.BackColor = color_foco
+        txt_telefono.Focus()
     End Sub
 
     Public Sub limpiarcajas()
@@ -242,6 +271,83 @@ Partial Public Class frmPrincipal
         txt_mail1.Text = ""
         Lb_datoscliente1.Text = " "
 
+    End Sub
+
+    Public Sub obtenerconstantes()
+        cadenavacia = ""
+        Tabla_Clientes = "Clientes"
+        msgan1 = "No se ha introducido ningún dato del cliente"
+        msgan2 = "Falta el nombre del cliente"
+        _nombrePrograma = Application.ProductName
+        _versionPrograma = Application.ProductVersion
+        _rutaDatos = rutaCompleta
+        cd = rutaCompleta
+        _iconoPrograma = Me.Icon
+        color_fondo = colorear.ObtenerColorPadre
+    End Sub
+
+    Public Sub colorescajatexto()
+        For Each caja In panel_datoscliente.Controls.OfType(Of TextBox).Concat(Panel_datosbusqueda.Controls.OfType(Of TextBox))
+            caja.BackColor = color_cajatexto
+        Next
+    End Sub
+
+    Public Sub habilitardatos()
+        For Each caja In panel_datoscliente.Controls.OfType(Of TextBox)
+            caja.ReadOnly = False
+        Next
+    End Sub
+
+    Public Sub deshabilitardatos()
+        For Each caja In panel_datoscliente.Controls.OfType(Of TextBox)
+            caja.ReadOnly = True
+        Next
+    End Sub
+
+    Private Sub OnTxtEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_apellidos.Enter, txt_cif.Enter, txt_direccion.Enter, txt_movil.Enter, txt_nombre.Enter, txt_numero.Enter, txt_piso.Enter, txt_poblacion.Enter, txt_provincia.Enter, txt_puerta.Enter, txt_telefono.Enter, txt_apellidos1.Click, txt_apellidos1.Enter, txt_cif1.Click, txt_cif1.Enter, txt_mail1.Click, txt_mail1.Enter, txt_movil1.Click, txt_movil1.Enter, txt_nombre1.Click, txt_nombre1.Enter, txt_poblacion1.Click, txt_provincia1.Click, txt_provincia1.Enter, txt_telefono1.Click, txt_telefono1.Enter
+        colorescajatexto()
+        sender.BackColor = color_foco
+    End Sub
+
+    Private Sub bt_buscar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_buscar.Click
+        bt_cancelarbusqueda_Click(sender, e)
+        panel_historico.Visible = False
+        Panel_datosbusqueda.Top = bt_situacionpaneles.Top
+        Panel_datosbusqueda.Left = bt_situacionpaneles.Left
+        Panel_datosbusqueda.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Lists the customers not removed whose fields contain what each filled search box holds.
+    ''' </summary>
+    Private Sub bt_busquedacliente_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_busquedacliente.Click
+        Dim da As New OleDb.OleDbDataAdapter("", conexionBD)
+        Dim cci As String = "select * from Clientes where (baja is null or baja<>'1')"
+        For Each caja In {txt_nombre1, txt_apellidos1, txt_cif1, txt_telefono1, txt_movil1, txt_mail1, txt_poblacion1, txt_provincia1}
+            Dim campo As String = caja.Name.Substring(4, caja.Name.Length - 5)
+            If caja.Text <> "" Then
+                cci &= " and " & campo & " like @" & campo
+                da.SelectCommand.Parameters.AddWithValue("@" & campo, "%" & caja.Text & "%")
+            End If
+        Next
+        da.SelectCommand.CommandText = cci
+        Dim dt As New DataTable
+        da.Fill(dt)
+        grid_resultado.DataSource = dt
+    End Sub
+
+    Private Sub grid_resultado_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles grid_resultado.CellClick
+        If e.RowIndex >= 0 Then
+            datobusqueda = grid_resultado.Rows(e.RowIndex).Cells("idcliente").Value
+            cargardatoscliente()
+        End If
+    End Sub
+
+    Private Sub bt_cancelarbusqueda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_cancelarbusqueda.Click
+        For Each caja In Panel_datosbusqueda.Controls.OfType(Of TextBox)
+            caja.Text = ""
+        Next
+        grid_resultado.DataSource = Nothing
     End Sub
 
 End Class
