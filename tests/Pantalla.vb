@@ -45,6 +45,13 @@ Friend Class Pantalla
         End Set
     End Property
 
+    ''' <summary>Shows a customer on the card, as a search does, and clicks Modificar.</summary>
+    Public Sub Modificar(ByVal codigo As Integer)
+        Campo("idClienteActual") = codigo
+        Form.cargardatoscliente()
+        Pulsar(Form.cmdmodificar)
+    End Sub
+
     ''' <summary>Raises an event (On + evento) and gives the exception that stopped its handlers.</summary>
     Public Function Lanzar(ByVal control As Control, ByVal evento As String, Optional ByVal argumentos As EventArgs = Nothing) As Exception
         Try

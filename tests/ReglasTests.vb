@@ -24,14 +24,6 @@ Public Class ReglasTests
     End Sub
 
     <Fact>
-    Public Sub CancelarLaBajaDejaElCliente()
-        Dim p As New Pantalla(Pantalla.Filas)
-        p.Form.lb_codigo.Text = "2"
-        Assert.NotNull(p.Responder(Sub() p.Pulsar(p.Form.cmdeliminar), aceptar:=False))
-        Assert.Equal(DBNull.Value, p.Consultar("select baja from Clientes where codigo=2"))
-    End Sub
-
-    <Fact>
     Public Sub BusquedaCombinaLosCriteriosYTomaLasComillasComoTexto()
         Dim p As New Pantalla(Pantalla.Filas & "insert into Clientes(nombre,apellidos,poblacion) values('Ana','O''Brien','Sevilla');")
         p.Form.txt_nombre1.Text = "an"

@@ -59,9 +59,7 @@ Public Class TrabajosTests
     <Fact>
     Public Sub ModificarClienteActualizaLaFilaDeLaFicha()
         Dim p As New Pantalla(Pantalla.Filas)
-        p.Campo("idClienteActual") = 2
-        p.Form.cargardatoscliente()
-        p.Pulsar(p.Form.cmdmodificar)
+        p.Modificar(2)
         Assert.Equal("Modificar", p.Campo("FuncionActual"))
         Assert.False(p.Form.txt_nombre.ReadOnly)
         p.Form.txt_nombre.Text = "Juan ""el"""
@@ -71,9 +69,11 @@ Public Class TrabajosTests
     End Sub
 
     <Fact>
-    Public Sub EliminarClienteConfirmadoLoDaDeBaja()
+    Public Sub EliminarClienteSoloConfirmadoLoDaDeBaja()
         Dim p As New Pantalla(Pantalla.Filas)
         p.Form.lb_codigo.Text = "2"
+        Assert.NotNull(p.Responder(Sub() p.Pulsar(p.Form.cmdeliminar), aceptar:=False))
+        Assert.Equal(DBNull.Value, p.Consultar("select baja from Clientes where codigo=2"))
         p.Responder(Sub() p.Pulsar(p.Form.cmdeliminar))
         Assert.Equal("1", p.Consultar("select baja from Clientes where codigo=2"))
         Assert.Equal(DBNull.Value, p.Consultar("select baja from Clientes where codigo=1"))
@@ -82,9 +82,7 @@ Public Class TrabajosTests
     <Fact>
     Public Sub CancelarVuelveALaPantallaInicialSinGuardar()
         Dim p As New Pantalla(Pantalla.Filas)
-        p.Campo("idClienteActual") = 2
-        p.Form.cargardatoscliente()
-        p.Pulsar(p.Form.cmdmodificar)
+        p.Modificar(2)
         p.Form.txt_nombre.Text = "Pedro"
         Pantalla.ParaEnLaRejillaOculta(p.Pulsar(p.Form.bt_cancelar))
         Assert.Equal("Juan", p.Consultar("select nombre from Clientes where codigo=2"))
