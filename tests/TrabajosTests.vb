@@ -29,8 +29,8 @@ Public Class TrabajosTests
     Public Sub PantallaInicialYElClicEnUnaFilaParanEnLosNombresOcultos()
         Dim p As New Pantalla(Pantalla.Filas)
         Pantalla.ParaEnLaRejillaOculta(p.Carga)
-        p.Form.grid_Clientes.DataSource = New UtilidadesNet.ConexionNet(p.Conexion()).ConsultaBD_DataTable("select * from Clientes")
-        Assert.Contains("MostrarCliente", p.Lanzar(p.Form.grid_Clientes, "CellClick", New DataGridViewCellEventArgs(0, 1)).StackTrace)
+        p.Form.grid_Clientes.Rows.Add("Ana", "Garcia")
+        Assert.Contains("MostrarCliente", p.Lanzar(p.Form.grid_Clientes, "CellClick", New DataGridViewCellEventArgs(0, 0)).StackTrace)
     End Sub
 
     <Fact>
