@@ -135,7 +135,7 @@ Partial Public Class frmPrincipal
             txt_telefono.Text = IIf(IsDBNull(txt_telefono.Text) = True, cadenavacia, txt_telefono.Text)
             txt_movil.Text = IIf(IsDBNull(txt_movil.Text) = True, cadenavacia, txt_movil.Text)
             txt_mail.Text = IIf(IsDBNull(txt_mail.Text) = True, cadenavacia, txt_mail.Text)
-            txt_descuento.Text = IIf(IsDBNull(txt_descuento.Text) = True, "0.00", txt_descuento.Text)
+            txt_descuento.Text = IIf(txt_descuento.Text = "", "0.00", txt_descuento.Text)
             txt_observaciones.Text = IIf(IsDBNull(txt_observaciones.Text) = True, cadenavacia, txt_observaciones.Text)
 
             Where += "nombre=""" & DoblarComillas(txt_nombre.Text) & ""","

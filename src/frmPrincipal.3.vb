@@ -165,9 +165,9 @@ Partial Public Class frmPrincipal
     Public Sub EscribirTeclado(tecla As Object)
         Dim asciikey As Integer
         If txt_activa IsNot Nothing Then
-            ' When the whole text is selected, it is cleared first, so the key replaces it. An
-            ' empty box also matches (0 = 0), and clearing it changes nothing.
-            If txt_activa.SelectionLength = txt_activa.Text.Length Then
+            ' When the whole text of a writable box is selected, it is cleared first, so the key
+            ' replaces it. An empty box also matches (0 = 0), and clearing it changes nothing.
+            If txt_activa.SelectionLength = txt_activa.Text.Length And txt_activa.ReadOnly = False Then
                 txt_activa.Text = ""
             End If
             txt_activa.SelectionStart = txt_activa.Text.Length
@@ -296,12 +296,16 @@ Partial Public Class frmPrincipal
                 If nArchivo.Length > 0 Then
                     Dim microsoftydir = ResourceKeyLookup.GetString(8074)
                     Dim archivo = microsoftydir & nArchivo
+                    Dim anterior As OleDbConnection = conexionBD
                     conexionBD = New OleDbConnection(archivo)
 
 
                     Try
                         conexionBD.Open()
                     Catch ex As Exception
+                        ' The form keeps its connection, and the failure is shown below.
+                        conexionBD = anterior
+                        Throw
                     End Try
 
                 End If
@@ -334,14 +338,17 @@ Partial Public Class frmPrincipal
         Dim archivo = microsoftydir & Application.StartupPath & ResourceKeyLookup.GetString(8167)
         Dim conR As New OleDbConnection(archivo)
         conR.Open()
-        Dim conexionR As New ConexionNet(conR)
+        Try
+            Dim conexionR As New ConexionNet(conR)
 
-        Dim drr As DataTableReader = conexionR.ConsultaBD_DataTableReader(ResourceKeyLookup.GetString(8506))
-        If drr.Read Then
-            disco = drr(ResourceKeyLookup.GetString(8567))
-            procesador = drr(ResourceKeyLookup.GetString(8578))
-        End If
-        conR.Close()
+            Dim drr As DataTableReader = conexionR.ConsultaBD_DataTableReader(ResourceKeyLookup.GetString(8506))
+            If drr.Read Then
+                disco = drr(ResourceKeyLookup.GetString(8567))
+                procesador = drr(ResourceKeyLookup.GetString(8578))
+            End If
+        Finally
+            conR.Close()
+        End Try
     End Sub
 
     ''' <summary>

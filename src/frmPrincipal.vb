@@ -108,19 +108,25 @@ Partial Public Class frmPrincipal
     End Function
     Private Sub OnFormClosingSave(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_salir.Click
         If bPedTelefonico = True Then
-            Dim nRegs As Integer = conexionNet.Update_BD_Local("Clientes", "update clientes set IdCliente=" & lblCod.Tag & "," & _
-                    "Telefono=" & txt_telefono.Text & "," & _
-                    "Nombre=" & txt_nombre.Text & " " & _
-                    txt_apellidos.Text & ",", "", False, Support.ResourceKeyLookup.GetString(2766), False, "", "", "", -1)
+            Dim nRegs As Integer = GuardarPedidoTelefonico(Support.ResourceKeyLookup.GetString(2766))
         ElseIf bPedTelefonicoModificacion = True Then
-            conexionNet.Update_BD_Local("Clientes", "update clientes set IdCliente=" & lblCod.Tag & "," & _
-                    "Telefono=" & txt_telefono.Text & "," & _
-                    "Nombre=" & txt_nombre.Text & " " & _
-                    txt_apellidos.Text & ",", "", False, Support.ResourceKeyLookup.GetString(2835), False, "", "", "", -1)
+            GuardarPedidoTelefonico(Support.ResourceKeyLookup.GetString(2835))
         End If
         frmInstancia = Nothing
         Me.Close()
     End Sub
+    ''' <summary>
+    ''' Writes the card's code, phone and full name (name and surname) to the Clientes rows that
+    ''' donde selects, with the values as parameters. Returns the number of rows changed.
+    ''' </summary>
+    Private Function GuardarPedidoTelefonico(ByVal donde As String) As Integer
+        Dim orden = conexionBD.CreateCommand()
+        orden.CommandText = "update Clientes set IdCliente=@id, Telefono=@telefono, Nombre=@nombre where " & donde
+        orden.Parameters.AddWithValue("@id", lblCod.Tag)
+        orden.Parameters.AddWithValue("@telefono", txt_telefono.Text)
+        orden.Parameters.AddWithValue("@nombre", txt_nombre.Text & " " & txt_apellidos.Text)
+        Return orden.ExecuteNonQuery()
+    End Function
     Public Sub PantallaInicial()
         cargarGridtodosClientes()
         MostrarCliente()

@@ -63,8 +63,10 @@ Public Class TrabajosTests
         Assert.Equal("Modificar", p.Campo("FuncionActual"))
         Assert.False(p.Form.txt_nombre.ReadOnly)
         p.Form.txt_nombre.Text = "Juan ""el"""
+        p.Form.txt_descuento.Text = ""
         Pantalla.ParaEnLaRejillaOculta(p.Pulsar(p.Form.bt_aceptar))
         Assert.Equal("Juan ""el""", p.Consultar("select nombre from Clientes where codigo=2"))
+        Assert.Equal("0.00", p.Consultar("select descuento from Clientes where codigo=2"))
         Assert.Equal("Ana", p.Consultar("select nombre from Clientes where codigo=1"))
     End Sub
 

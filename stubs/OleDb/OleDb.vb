@@ -1,7 +1,6 @@
 ' Stand-in for System.Data.OleDb, whose Mono version throws NotImplementedException: the Access
 ' (Jet) data file is a SQLite file here, and the connection and the adapter hand on to
 ' Mono.Data.Sqlite, whose classes are sealed. Jet's "select top n ..." becomes "select ... limit n".
-Imports System.Data.Common
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
@@ -46,7 +45,7 @@ Namespace Global.System.Data.OleDb
             Sqlite.Close()
         End Sub
 
-        Public Function CreateCommand() As DbCommand
+        Public Function CreateCommand() As SqliteCommand
             Return Sqlite.CreateCommand()
         End Function
     End Class
