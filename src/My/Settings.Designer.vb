@@ -20,7 +20,7 @@ Namespace My
     End Class
 End Namespace
 
-Namespace Support
+Namespace My
     
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
