@@ -28,7 +28,7 @@ Partial Public Class frmPrincipal
         txt_observaciones.BackColor = color_foco
     End Sub
 
-    Private Sub NoOpHandlerOne(sender As Object, e As EventArgs) Handles txt_observaciones.TextChanged
+    Private Sub txt_observaciones_TextChanged(sender As Object, e As EventArgs) Handles txt_observaciones.TextChanged
 
     End Sub
 
@@ -115,7 +115,7 @@ Partial Public Class frmPrincipal
     Private Sub NoOpHandlerTwo(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub NoOpHandlerThree(sender As Object, e As EventArgs) Handles txt_cif.TextChanged
+    Private Sub txt_cif_TextChanged(sender As Object, e As EventArgs) Handles txt_cif.TextChanged
     End Sub
 
     ''' <summary>
@@ -200,14 +200,14 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub OnTextBoxEnter(sender As Object, e As EventArgs) Handles txt_cif1.GotFocus, txt_movil1.GotFocus, txt_telefono1.GotFocus, txt_mail1.GotFocus, txt_provincia1.GotFocus, txt_apellidos1.GotFocus, txt_nombre1.GotFocus, txt_poblacion1.GotFocus, txt_cif.GotFocus, txt_movil.GotFocus, txt_telefono.GotFocus, txt_mail.GotFocus, txt_descuento.GotFocus, txt_provincia.GotFocus, txt_puerta.GotFocus, txt_numero.GotFocus, txt_piso.GotFocus, txt_observaciones.GotFocus, txt_direccion.GotFocus, txt_apellidos.GotFocus, txt_nombre.GotFocus, txt_poblacion.GotFocus, txt_cp.GotFocus
+    Private Sub OnTextBoxGotFocus(sender As Object, e As EventArgs) Handles txt_cif1.GotFocus, txt_movil1.GotFocus, txt_telefono1.GotFocus, txt_mail1.GotFocus, txt_provincia1.GotFocus, txt_apellidos1.GotFocus, txt_nombre1.GotFocus, txt_poblacion1.GotFocus, txt_cif.GotFocus, txt_movil.GotFocus, txt_telefono.GotFocus, txt_mail.GotFocus, txt_descuento.GotFocus, txt_provincia.GotFocus, txt_puerta.GotFocus, txt_numero.GotFocus, txt_piso.GotFocus, txt_observaciones.GotFocus, txt_direccion.GotFocus, txt_apellidos.GotFocus, txt_nombre.GotFocus, txt_poblacion.GotFocus, txt_cp.GotFocus
         ' Remembers the box so the on-screen keyboard knows where to write.
         txt_activa = sender
         CallByName(sender, ResourceKeyLookup.GetString(8015), CallType.Let, colorear.ObtenerColor_Foco)
         CallByName(sender, ResourceKeyLookup.GetString(8034), CallType.Method)
     End Sub
 
-    Private Sub OnTextBoxLeave(sender As Object, e As EventArgs) Handles txt_cif1.LostFocus, txt_movil1.LostFocus, txt_telefono1.LostFocus, txt_mail1.LostFocus, txt_provincia1.LostFocus, txt_apellidos1.LostFocus, txt_nombre1.LostFocus, txt_poblacion1.LostFocus, txt_cif.LostFocus, txt_movil.LostFocus, txt_telefono.LostFocus, txt_mail.LostFocus, txt_descuento.LostFocus, txt_provincia.LostFocus, txt_puerta.LostFocus, txt_numero.LostFocus, txt_piso.LostFocus, txt_observaciones.LostFocus, txt_direccion.LostFocus, txt_apellidos.LostFocus, txt_nombre.LostFocus, txt_poblacion.LostFocus, txt_cp.LostFocus
+    Private Sub OnTextBoxLostFocus(sender As Object, e As EventArgs) Handles txt_cif1.LostFocus, txt_movil1.LostFocus, txt_telefono1.LostFocus, txt_mail1.LostFocus, txt_provincia1.LostFocus, txt_apellidos1.LostFocus, txt_nombre1.LostFocus, txt_poblacion1.LostFocus, txt_cif.LostFocus, txt_movil.LostFocus, txt_telefono.LostFocus, txt_mail.LostFocus, txt_descuento.LostFocus, txt_provincia.LostFocus, txt_puerta.LostFocus, txt_numero.LostFocus, txt_piso.LostFocus, txt_observaciones.LostFocus, txt_direccion.LostFocus, txt_apellidos.LostFocus, txt_nombre.LostFocus, txt_poblacion.LostFocus, txt_cp.LostFocus
         ' txt_activa is deliberately left set here. Pressing a keyboard button takes the focus
         ' away from the box, and the key must still reach it.
         CallByName(sender, ResourceKeyLookup.GetString(8015), CallType.Let, colorear.ObtenercolorTextBox)

@@ -93,13 +93,13 @@ Partial Public Class frmPrincipal
                     ' the code shown in the VALUES list.
                     Utilidades.Insert_BD_Local(Tabla_Clientes, consulta, "", False, "")
 
-                    ' The Tag is set before OnFormClosingSave runs, so it already holds the new
+                    ' The Tag is set before bt_salir_Click runs, so it already holds the new
                     ' customer's code at that point.
                     lblCod.Tag = CodigoNumerico
 
                     ' This happens only when the card was opened from the phone-order window; the
                     ' close handler runs before the screen is reset.
-                    If bPedTelefonico Or bPedTelefonicoModificacion Then OnFormClosingSave(bt_salir, Nothing)
+                    If bPedTelefonico Or bPedTelefonicoModificacion Then bt_salir_Click(bt_salir, Nothing)
                     PantallaInicial()
                     ' The buttons return to browse mode: accept and cancel are hidden, and new,
                     ' modify, remove and search are shown again.
@@ -161,7 +161,7 @@ Partial Public Class frmPrincipal
             lblCod.Tag = idClienteActual
 
             '-- Comprobar si viene de la ventana de pedidos telefónicos
-            If bPedTelefonico Or bPedTelefonicoModificacion Then OnFormClosingSave(bt_salir, Nothing)
+            If bPedTelefonico Or bPedTelefonicoModificacion Then bt_salir_Click(bt_salir, Nothing)
             '-- fin de comprobar si viene de la ventana de pedidos telefónicos
 
             PantallaInicial()

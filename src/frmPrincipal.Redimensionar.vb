@@ -50,7 +50,7 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub HandleLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub OnFormResize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
     End Sub
 
     ''' <summary>

@@ -106,7 +106,7 @@ Partial Public Class frmPrincipal
         dtR.Close()
         Return bRet
     End Function
-    Private Sub OnFormClosingSave(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_salir.Click
+    Private Sub bt_salir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_salir.Click
         If bPedTelefonico = True Then
             Dim nRegs As Integer = GuardarPedidoTelefonico(Support.ResourceKeyLookup.GetString(2766))
         ElseIf bPedTelefonicoModificacion = True Then
