@@ -276,7 +276,7 @@ Partial Public Class frmPrincipal
         Dim strcont As String
         strcont = ResourceKeyLookup.GetString(8074) & Application.StartupPath & ResourceKeyLookup.GetString(8167)
         ' The connection is only created here; it is not opened.
-        cb = New OleDbConnection(strcont)
+        conexionInformes = New OleDbConnection(strcont)
 
 
     End Sub

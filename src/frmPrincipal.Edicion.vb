@@ -116,7 +116,7 @@ Partial Public Class frmPrincipal
 
         If FuncionActual = "Modificar" Then
 
-            Dim Where As String = ""
+            Dim Campos As String = ""
             ' Val turns a blank or non-numeric label into 0, and ObtenerCodigoCliente never hands
             ' out 0 as a code.
             Dim CodigoNumerico As Integer = Val(lb_codigo.Text)
@@ -138,24 +138,24 @@ Partial Public Class frmPrincipal
             txt_descuento.Text = IIf(txt_descuento.Text = "", "0.00", txt_descuento.Text)
             txt_observaciones.Text = IIf(IsDBNull(txt_observaciones.Text) = True, cadenavacia, txt_observaciones.Text)
 
-            Where += "nombre=""" & DoblarComillas(txt_nombre.Text) & ""","
-            Where += "apellidos=""" & DoblarComillas(txt_apellidos.Text) & ""","
-            Where += "cif=""" & DoblarComillas(txt_cif.Text) & ""","
-            Where += "direccion=""" & DoblarComillas(txt_direccion.Text) & ""","
-            Where += "numero=""" & DoblarComillas(txt_numero.Text) & ""","
-            Where += "piso=""" & DoblarComillas(txt_piso.Text) & ""","
-            Where += "puerta=""" & DoblarComillas(txt_puerta.Text) & ""","
-            Where += "poblacion=""" & DoblarComillas(txt_poblacion.Text) & ""","
-            Where += "cp=""" & DoblarComillas(txt_cp.Text) & ""","
-            Where += "telefono=""" & DoblarComillas(txt_telefono.Text) & ""","
-            Where += "movil=""" & DoblarComillas(txt_movil.Text) & ""","
-            Where += "mail=""" & DoblarComillas(txt_mail.Text) & ""","
-            Where += "provincia=""" & DoblarComillas(txt_provincia.Text) & ""","
-            Where += "descuento=""" & DoblarComillas(txt_descuento.Text) & ""","
-            Where += "observaciones=""" & DoblarComillas(txt_observaciones.Text) & """"
+            Campos += "nombre=""" & DoblarComillas(txt_nombre.Text) & ""","
+            Campos += "apellidos=""" & DoblarComillas(txt_apellidos.Text) & ""","
+            Campos += "cif=""" & DoblarComillas(txt_cif.Text) & ""","
+            Campos += "direccion=""" & DoblarComillas(txt_direccion.Text) & ""","
+            Campos += "numero=""" & DoblarComillas(txt_numero.Text) & ""","
+            Campos += "piso=""" & DoblarComillas(txt_piso.Text) & ""","
+            Campos += "puerta=""" & DoblarComillas(txt_puerta.Text) & ""","
+            Campos += "poblacion=""" & DoblarComillas(txt_poblacion.Text) & ""","
+            Campos += "cp=""" & DoblarComillas(txt_cp.Text) & ""","
+            Campos += "telefono=""" & DoblarComillas(txt_telefono.Text) & ""","
+            Campos += "movil=""" & DoblarComillas(txt_movil.Text) & ""","
+            Campos += "mail=""" & DoblarComillas(txt_mail.Text) & ""","
+            Campos += "provincia=""" & DoblarComillas(txt_provincia.Text) & ""","
+            Campos += "descuento=""" & DoblarComillas(txt_descuento.Text) & ""","
+            Campos += "observaciones=""" & DoblarComillas(txt_observaciones.Text) & """"
 
             ' Only the row whose Codigo equals the code shown on the card is updated.
-            Utilidades.Update_BD_Local(Tabla_Clientes, Where, "", False, "Codigo=" & CodigoNumerico & "", False, "", "", "", -1)
+            Utilidades.Update_BD_Local(Tabla_Clientes, Campos, "", False, "Codigo=" & CodigoNumerico & "", False, "", "", "", -1)
 
             ' After an edit the Tag takes idClienteActual, not the code read from the label.
             lblCod.Tag = idClienteActual
@@ -188,9 +188,9 @@ Partial Public Class frmPrincipal
         ' MAX always returns one row; on an empty table that row holds DBNull, which is treated as
         ' 0 here.
         If dtr.Read() Then
-            Dim CampoTexto As Long = IIf(IsDBNull(dtr.Item("Codigo")) = True, 0, dtr.Item("Codigo"))
+            Dim CodigoMaximo As Long = IIf(IsDBNull(dtr.Item("Codigo")) = True, 0, dtr.Item("Codigo"))
 
-            If CampoTexto > 0 Then
+            If CodigoMaximo > 0 Then
                 ObtenerCodigoCliente = IIf(IsDBNull(dtr.Item("Codigo")) = True, 1, dtr.Item("Codigo") + 1)
             End If
         End If

@@ -22,7 +22,7 @@ Partial Public Class frmPrincipal
     Dim colorear As ColorearNet
     Dim licencia As New ClsUtilidadesNet
     Dim traductor As IdiomasNet
-    Dim cb As OleDb.OleDbConnection
+    Dim conexionInformes As OleDb.OleDbConnection
     Dim txt_activa As TextBox
     Shared m_frmInstance As frmPrincipal
     Dim sDisco, sProc, sIdioma, rutaCompleta, nombreBD As String
