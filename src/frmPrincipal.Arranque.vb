@@ -92,12 +92,6 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub OnGridClientesCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_Clientes.CellClick
-        Dim indice As Long
-        indice = e.RowIndex
-        If indice < 0 Or indice >= grid_Clientes.Rows.Count Then
-            indice = 0
-        End If
-
         ' MostrarCliente reads the grid's current row, not e.RowIndex.
         MostrarCliente()
 
@@ -237,12 +231,10 @@ Partial Public Class frmPrincipal
     Public Sub lanzarPrincipal()
         obtenerconstantes()
 
-        Dim c = colorear
-        c.ColorearFormulario(Me)
+        colorear.ColorearFormulario(Me)
 
-        Dim r = _resizer
-        r.ObtenerDimensiones(_lastWidth, _lastHeight)
-        r.CambiarTamaño(Me, Me.Width, Me.Height, _lastWidth, _lastHeight, True)
+        _resizer.ObtenerDimensiones(_lastWidth, _lastHeight)
+        _resizer.CambiarTamaño(Me, Me.Width, Me.Height, _lastWidth, _lastHeight, True)
 
         _lastWidth = Me.Width
         _lastHeight = Me.Height
@@ -294,8 +286,7 @@ Partial Public Class frmPrincipal
             Try
                 Dim nArchivo As String = Openfile.FileName
                 If nArchivo.Length > 0 Then
-                    Dim microsoftydir = ResourceKeyLookup.GetString(8074)
-                    Dim archivo = microsoftydir & nArchivo
+                    Dim archivo = ResourceKeyLookup.GetString(8074) & nArchivo
                     Dim anterior As OleDbConnection = conexionBD
                     conexionBD = New OleDbConnection(archivo)
 
@@ -310,7 +301,7 @@ Partial Public Class frmPrincipal
 
                 End If
             Catch ex As Exception
-                Dim f As DialogResult = MessageBox.Show(ResourceKeyLookup.GetString(8377) & ex.Message)
+                MessageBox.Show(ResourceKeyLookup.GetString(8377) & ex.Message)
 
             End Try
         End If

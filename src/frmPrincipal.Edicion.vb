@@ -16,7 +16,6 @@ Partial Public Class frmPrincipal
     Private Sub HandleSaveClick(sender As Object, e As EventArgs) Handles bt_aceptar.Click
 
         Dim consulta As String = ""
-        Dim bComprobar As Boolean = False
 
         ' Only "Nuevo" and "Modificar" do anything here; any other FuncionActual value leaves the
         ' click with no effect.
@@ -28,7 +27,7 @@ Partial Public Class frmPrincipal
 
                 ' This message appears only when every listed field is empty at once; otherwise
                 ' the name is the only field that is required.
-                Dim result As MsgBoxResult = MsgBox(msgan1, vbOKOnly)
+                MsgBox(msgan1, vbOKOnly)
 
             Else
 

@@ -108,7 +108,7 @@ Partial Public Class frmPrincipal
     End Function
     Private Sub bt_salir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_salir.Click
         If bPedTelefonico = True Then
-            Dim nRegs As Integer = GuardarPedidoTelefonico(Support.ResourceKeyLookup.GetString(2766))
+            GuardarPedidoTelefonico(Support.ResourceKeyLookup.GetString(2766))
         ElseIf bPedTelefonicoModificacion = True Then
             GuardarPedidoTelefonico(Support.ResourceKeyLookup.GetString(2835))
         End If
