@@ -345,7 +345,7 @@ Partial Public Class frmPrincipal
     ''' <summary>
     ''' Stores the size at the start of a user resize as the last known size.
     ''' </summary>
-    Private Sub OnFormResizeStoreSize(sender As Object, e As EventArgs) Handles Me.ResizeBegin
+    Private Sub OnFormResizeBeginStoreSize(sender As Object, e As EventArgs) Handles Me.ResizeBegin
         _lastWidth = Me.Width
         _lastHeight = Me.Height
     End Sub
