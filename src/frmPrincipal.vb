@@ -117,16 +117,16 @@ Partial Public Class frmPrincipal
     End Sub
     ''' <summary>
     ''' Writes the card's code, phone and full name (name and surname) to the Clientes rows that
-    ''' donde selects, with the values as parameters. Returns the number of rows changed.
+    ''' donde selects, with the values as parameters.
     ''' </summary>
-    Private Function GuardarPedidoTelefonico(ByVal donde As String) As Integer
+    Private Sub GuardarPedidoTelefonico(ByVal donde As String)
         Dim orden = conexionBD.CreateCommand()
         orden.CommandText = "update Clientes set IdCliente=@id, Telefono=@telefono, Nombre=@nombre where " & donde
         orden.Parameters.AddWithValue("@id", lblCod.Tag)
         orden.Parameters.AddWithValue("@telefono", txt_telefono.Text)
         orden.Parameters.AddWithValue("@nombre", txt_nombre.Text & " " & txt_apellidos.Text)
-        Return orden.ExecuteNonQuery()
-    End Function
+        orden.ExecuteNonQuery()
+    End Sub
     Public Sub PantallaInicial()
         cargarGridtodosClientes()
         MostrarCliente()
